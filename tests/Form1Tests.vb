@@ -29,12 +29,16 @@ Public Class Form1Tests
         form.MenuItem2.PerformClick()
     End Sub
 
+    Private Shared Sub AssertLabels(ByVal form As Form1, ByVal outgoing As String, ByVal incoming As String, ByVal missed As String)
+        Assert.Equal("Outgoing Calls: " & outgoing, form.Label3.Text)
+        Assert.Equal("Incoming Calls: " & incoming, form.Label4.Text)
+        Assert.Equal("Missed Calls: " & missed, form.Label5.Text)
+    End Sub
+
     <Fact>
     Public Sub StartLaysOutTheOutputLabels()
         Using form As Form1 = Open()
-            Assert.Equal("Outgoing Calls: ", form.Label3.Text)
-            Assert.Equal("Incoming Calls: ", form.Label4.Text)
-            Assert.Equal("Missed Calls: ", form.Label5.Text)
+            AssertLabels(form, "", "", "")
         End Using
     End Sub
 
@@ -57,9 +61,7 @@ Public Class Form1Tests
             form.DateTimePicker1.Value = New DateTime(2026, 12, 10, 23, 0, 0)
             form.DateTimePicker2.Value = New DateTime(2026, 12, 11, 0, 0, 0)
             ClickGet(form, DialogResult.OK)
-            Assert.Equal("Outgoing Calls: 2.67 minutes", form.Label3.Text)
-            Assert.Equal("Incoming Calls: 1.5 minutes", form.Label4.Text)
-            Assert.Equal("Missed Calls: 1", form.Label5.Text)
+            AssertLabels(form, "2.67 minutes", "1.5 minutes", "1")
         End Using
     End Sub
 
@@ -86,9 +88,7 @@ Public Class Form1Tests
             form.ComboBox1.SelectedItem = "30"
             form.CheckBox1.CheckState = CheckState.Checked
             ClickGet(form, DialogResult.OK)
-            Assert.Equal("Outgoing Calls: 2.67 minutes", form.Label3.Text)
-            Assert.Equal("Incoming Calls: 1.5 minutes", form.Label4.Text)
-            Assert.Equal("Missed Calls: 1", form.Label5.Text)
+            AssertLabels(form, "2.67 minutes", "1.5 minutes", "1")
         End Using
     End Sub
 
@@ -100,9 +100,7 @@ Public Class Form1Tests
             ClickGet(form, DialogResult.OK)
             Assert.Equal("Missed Calls: 1", form.Label5.Text)
             ClickGet(form, DialogResult.Cancel)
-            Assert.Equal("Outgoing Calls: ", form.Label3.Text)
-            Assert.Equal("Incoming Calls: ", form.Label4.Text)
-            Assert.Equal("Missed Calls: ", form.Label5.Text)
+            AssertLabels(form, "", "", "")
         End Using
     End Sub
 
