@@ -113,6 +113,10 @@ Public Class Form1
                                         ' whole minute. With Rnd 30, a 2:40 call counts as 2:00 +
                                         ' 1:00 = 3:00.
                                         outg = outg.Add(cl(i).EndTime.Subtract(cl(i).StartTime)).Subtract(secs).Add(oneMinute)
+                                    Else
+                                        ' Below Rnd the seconds part is dropped. With Rnd 30, a 2:10 call
+                                        ' counts as 2:00.
+                                        outg = outg.Add(cl(i).EndTime.Subtract(cl(i).StartTime)).Subtract(New TimeSpan(0, 0, cl(i).EndTime.Subtract(cl(i).StartTime).Seconds))
                                     End If
                                 Else
                                     outg = outg.Add(cl(i).EndTime.Subtract(cl(i).StartTime))

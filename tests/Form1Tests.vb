@@ -66,14 +66,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub GetWithRndRoundsAnOutgoingCallUpToTheNextMinute()
-        WriteLog("Outgoing,2026-12-10 10:00:00,2026-12-10 10:02:40")
+    Public Sub GetWithRndRoundsAnOutgoingCallUpFromRndAndDownBelowIt()
+        WriteLog("Outgoing,2026-12-10 10:00:00,2026-12-10 10:02:40",
+                 "Outgoing,2026-12-10 09:00:00,2026-12-10 09:02:10")
         Using form As Form1 = Open()
             form.DateTimePicker1.Value = New DateTime(2026, 12, 10)
             form.DateTimePicker2.Value = New DateTime(2026, 12, 10)
             form.ComboBox1.SelectedItem = "30"
             ClickGet(form, DialogResult.OK)
-            Assert.Equal("Outgoing Calls: 3 minutes", form.Label3.Text)
+            Assert.Equal("Outgoing Calls: 5 minutes", form.Label3.Text)
         End Using
     End Sub
 
