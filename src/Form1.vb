@@ -74,8 +74,8 @@ Public Class Form1
         Label4.Text = "Incoming Calls: "
         Label5.Text = "Missed Calls: "
 
-        Dim ut As Integer = MsgBox("Computing Call Logs, Please Wait...", MsgBoxStyle.OkCancel)
-        If ut = MsgBoxResult.Ok Then
+        Dim answer As Integer = MsgBox("Computing Call Logs, Please Wait...", MsgBoxStyle.OkCancel)
+        If answer = MsgBoxResult.Ok Then
             Dim cl As New InTheHand.WindowsMobile.Telephony.CallHistory()
             Dim i, mc As Integer
             mc = 0
